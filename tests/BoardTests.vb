@@ -7,7 +7,7 @@ Public Class BoardTests
             Dim free = Enumerable.Range(1, 9).First(Function(n) Box(board, n).Enabled)
             Play(board, free)
             Assert.Equal(human, Box(board, free).Text)
-            WaitFor(Function() Status(board).StartsWith("Game Over!") OrElse Marks(board).Count(Function(c) c = "X"c) = Marks(board).Count(Function(c) c = "O"c) + If(human = "X", 0, 1))
+            WaitFor(Function() Status(board).StartsWith("Game Over!") OrElse Count(board, "X"c) = Count(board, "O"c) + If(human = "X", 0, 1))
         Loop
         Assert.Contains(Status(board), Results)
     End Sub
@@ -22,7 +22,7 @@ Public Class BoardTests
                 WaitFor(Function() Status(board) = "Human, it's your turn.")
                 Play(board, 5)
                 WaitFor(Function() Marks(board).Contains("O"))
-                Assert.Equal(1, Marks(board).Count(Function(c) c = "O"c))
+                Assert.Equal(1, Count(board, "O"c))
                 Assert.Equal("X", Box(board, 5).Text)
                 PlayToTheEnd(board, "X")
             End Sub)
@@ -72,7 +72,7 @@ Public Class BoardTests
                 Press(board, "newgame")
                 Assert.Equal(".........", Marks(board))
                 WaitFor(Function() Marks(board) <> ".........")
-                Assert.Equal(1, Marks(board).Count(Function(c) c = "X"c))
+                Assert.Equal(1, Count(board, "X"c))
                 Assert.DoesNotContain("O", Marks(board))
             End Sub)
     End Sub

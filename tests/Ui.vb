@@ -78,6 +78,10 @@ Module Ui
         Return String.Concat(Enumerable.Range(1, 9).Select(Function(n) If(Box(board, n).Text = "", ".", Box(board, n).Text)))
     End Function
 
+    Function Count(board As Form, mark As Char) As Integer
+        Return Marks(board).Count(Function(c) c = mark)
+    End Function
+
     Function Status(board As Form) As String
         Return board.Controls.Find("status", True)(0).Text
     End Function
@@ -92,10 +96,15 @@ Module Ui
         Loop
     End Sub
 
-    ''' <summary>Starts a new game, plays these marks, and returns the box of the computer's next mark.</summary>
-    Function Reply(board As Form, ParamArray boxes() As Integer) As Integer
+    ''' <summary>Presses New and plays these marks.</summary>
+    Sub NewGame(board As Form, ParamArray boxes() As Integer)
         Press(board, "newgame")
         Play(board, boxes)
+    End Sub
+
+    ''' <summary>Starts a new game, plays these marks, and returns the box of the computer's next mark.</summary>
+    Function Reply(board As Form, ParamArray boxes() As Integer) As Integer
+        NewGame(board, boxes)
         Dim before = Marks(board)
         WaitFor(Function() Marks(board) <> before)
         Return Enumerable.Range(1, 9).Single(Function(n) Marks(board)(n - 1) <> before(n - 1))
