@@ -82,8 +82,7 @@ Public Class BoardTests
         Run(Sub()
                 For Each mode In {"playervscpu", "cpuvsplayer", "playervsplayer"}
                     Dim board = Start(mode)
-                    Press(board, "newgame")
-                    Play(board, 1, 2)
+                    NewGame(board, 1, 2)
                     Press(board, "mainmenu")
                     Assert.False(board.Visible)
                     Assert.True(Menu.Visible)
