@@ -184,32 +184,32 @@ Friend Class playervsplayerform
 	Public Function check()
 		'check for box 1-3
 		If box1.Text = box2.Text And box1.Text = box3.Text And box1.Enabled = False And box2.Enabled = False And box3.Enabled = False Then
-			displaywin((1))
+			displaywin(1)
 			'check for box 4-6
 		ElseIf box4.Text = box5.Text And box4.Text = box6.Text And box4.Enabled = False And box5.Enabled = False And box6.Enabled = False Then 
-			displaywin((1))
+			displaywin(1)
 			'check for box 7-9
 		ElseIf box7.Text = box8.Text And box7.Text = box9.Text And box7.Enabled = False And box8.Enabled = False And box9.Enabled = False Then 
-			displaywin((1))
+			displaywin(1)
 			'check for box 1-4-7
 		ElseIf box1.Text = box4.Text And box1.Text = box7.Text And box1.Enabled = False And box4.Enabled = False And box7.Enabled = False Then 
-			displaywin((1))
+			displaywin(1)
 			'check for box 2-5-8
 		ElseIf box2.Text = box5.Text And box2.Text = box8.Text And box2.Enabled = False And box5.Enabled = False And box8.Enabled = False Then 
-			displaywin((1))
+			displaywin(1)
 			'check for box 3-6-9
 		ElseIf box3.Text = box6.Text And box3.Text = box9.Text And box3.Enabled = False And box6.Enabled = False And box9.Enabled = False Then 
-			displaywin((1))
+			displaywin(1)
 			'check for box 1-5-9
 		ElseIf box1.Text = box5.Text And box1.Text = box9.Text And box1.Enabled = False And box5.Enabled = False And box9.Enabled = False Then 
-			displaywin((1))
+			displaywin(1)
 			'check for box 3-5-7
 		ElseIf box3.Text = box5.Text And box3.Text = box7.Text And box3.Enabled = False And box5.Enabled = False And box7.Enabled = False Then 
-			displaywin((1))
+			displaywin(1)
 			'check if game has ended without winner already known
 		ElseIf box1.Enabled = False And box2.Enabled = False And box3.Enabled = False And box4.Enabled = False And box5.Enabled = False And box6.Enabled = False And box7.Enabled = False And box8.Enabled = False And box9.Enabled = False Then 
 			' Reached only when all nine boxes are marked and no line matched.
-			displaywin((0))
+			displaywin(0)
 		End If
 		
 		newgame.Focus()
