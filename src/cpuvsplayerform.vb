@@ -230,11 +230,10 @@ Friend Class cpuvsplayerform
     End Sub
 
     ''' <summary>
-    ''' Every box handler calls this after each mark. It is declared without a return type, so it
-    ''' returns Object, always Nothing, and callers ignore it. The tests stop at the first match, so
-    ''' only one result is reported per mark.
+    ''' Every box handler calls this after each mark. The tests stop at the first match, so only one
+    ''' result is reported per mark.
     ''' </summary>
-    Public Function check()
+    Public Sub check()
 
         ' This is the final version of a huge heap of code that checks to see if anybody won or if the game was a tie.
         ' The algorithm I came up with is quite efficient, because it only has to check if the game is over each time the player makes a move.
@@ -286,13 +285,13 @@ Friend Class cpuvsplayerform
         ' Focus moves to the New button after every mark, the computer's included, so no board
         ' button keeps the focus.
         newgame.Focus()
-    End Function
+    End Sub
 
     ' I went through quite a while of trial and error to make this win message
     ' Even though the player can only win, the computer helps debug the better position for the player,
     ' therefore meaning another requirement is to make the computer win, or in other words the player loose
 
-    Public Function displaywin(ByRef someplayerwon As Short)
+    Public Sub displaywin(ByRef someplayerwon As Short)
         ' The flag is set before any MsgBox below on purpose. A message box runs its own message
         ' loop, and Timer1 keeps ticking during it. After a human win turn is already 1, so
         ' without the flag those ticks would let the computer place another X behind the message.
@@ -351,7 +350,7 @@ Friend Class cpuvsplayerform
         box7.Enabled = False
         box8.Enabled = False
         box9.Enabled = False
-    End Function
+    End Sub
 
     ' Theres a lot of code here. It took me a full afternoon and evening to get to where i am today
 

@@ -213,7 +213,7 @@ Friend Class playervscpuform
 	''' This looks for three equal marks in a row, column or diagonal, then for a full board, and
 	''' ends the game through displaywin.
 	''' </summary>
-	Public Function check()
+	Public Sub check()
 		' Each line also needs all three squares disabled. Otherwise three empty squares, whose
 		' texts are equal, would count as a win on the first move.
 		If box1.Text = box2.Text And box1.Text = box3.Text And box1.Enabled = False And box2.Enabled = False And box3.Enabled = False Then
@@ -253,12 +253,12 @@ Friend Class playervscpuform
 		' disables.
 		newgame.Focus()
 
-	End Function
+	End Sub
 	''' <summary>
 	''' someplayerwon is 1 for a completed line and 0 for a full board. The winner is found from
 	''' turn, which the square handler has already flipped.
 	''' </summary>
-	Public Function displaywin(ByRef someplayerwon As Short)
+	Public Sub displaywin(ByRef someplayerwon As Short)
 		' Setting gamehasended stops Timer1_Tick from making further computer moves until
 		' newgame_Click clears it.
 		gamehasended = 1
@@ -311,7 +311,7 @@ Friend Class playervscpuform
 		box7.Enabled = False
 		box8.Enabled = False
 		box9.Enabled = False
-	End Function
+	End Sub
 	''' <summary>
 	''' Timer1 runs every millisecond. It refreshes the status text and, when it is the computer's
 	''' turn, makes at most one computer move per tick.

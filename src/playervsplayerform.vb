@@ -181,7 +181,7 @@ Friend Class playervsplayerform
 	''' Text "" and would otherwise count as a matching line. Wins are tested before the full-board
 	''' tie, so a ninth move that completes a line is reported as a win.
 	''' </summary>
-	Public Function check()
+	Public Sub check()
 		'check for box 1-3
 		If box1.Text = box2.Text And box1.Text = box3.Text And box1.Enabled = False And box2.Enabled = False And box3.Enabled = False Then
 			displaywin(1)
@@ -213,9 +213,9 @@ Friend Class playervsplayerform
 		End If
 		
 		newgame.Focus()
-	End Function
+	End Sub
 	
-	Public Function displaywin(ByRef someplayerwon As Short)
+	Public Sub displaywin(ByRef someplayerwon As Short)
 		' Setting this stops the timer from overwriting the "Game Over" status, and disabling
 		' every box blocks further moves until New is pressed.
 		gamehasended = 1
@@ -244,7 +244,7 @@ Friend Class playervsplayerform
 		box7.Enabled = False
 		box8.Enabled = False
 		box9.Enabled = False
-	End Function
+	End Sub
 	
 	Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
 		' With an interval of 1 ms, this overwrites status whenever gamehasended is 0, so newgame
